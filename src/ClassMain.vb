@@ -39,20 +39,21 @@ Public Class ClassMain
             End If
             If ProjList.Count > 0 Then
                 'AktivierungsDlg zur Auswahl des aktuellen Projektes
-                Dim D_ProjAuswahl As New Dialg_ProjAusw
+                Using D_ProjAuswahl As New Dialg_ProjAusw
 
-                If D_ProjAuswahl.ShowDialog() = DialogResult.OK Then
-                    WahlProjekt = ProjList(D_ProjAuswahl.index)
-                    ' Move the chosen project to the front so the saved list stays newest first.
-                    ProjList.Remove(WahlProjekt)
-                    ProjList.Insert(0, WahlProjekt)
-                    Projektliste_Save()
-                    'Setzen der Standartwerte
-                    iProp_schreiben(NamenListe)
-                Else
-                    WahlProjekt = Nothing
-                    Exit Sub
-                End If
+                    If D_ProjAuswahl.ShowDialog() = DialogResult.OK Then
+                        WahlProjekt = ProjList(D_ProjAuswahl.index)
+                        ' Move the chosen project to the front so the saved list stays newest first.
+                        ProjList.Remove(WahlProjekt)
+                        ProjList.Insert(0, WahlProjekt)
+                        Projektliste_Save()
+                        'Setzen der Standartwerte
+                        iProp_schreiben(NamenListe)
+                    Else
+                        WahlProjekt = Nothing
+                        Exit Sub
+                    End If
+                End Using
             End If
         End If
 

@@ -24,7 +24,6 @@ Public Class Dialg_ProjAusw
 
     Private Sub Dialg_ProjAusw_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim i As Integer
-        Dim dialg As Dialg_Neu
         If ClassMain.ProjList.Count > 0 Then
             CB_Auswahl.Items.Clear()
             For i = 0 To ClassMain.ProjList.Count - 1
@@ -33,15 +32,18 @@ Public Class Dialg_ProjAusw
             ' Raises SelectedIndexChanged, which sets _wahlProjekt and the company caption.
             CB_Auswahl.SelectedIndex = 0
         Else
-            dialg = New Dialg_Neu
-            If dialg.ShowDialog = Windows.Forms.DialogResult.OK Then
-                ' The newest project goes first, and the list keeps at most 8 entries, so a 9th
-                ' entry drops the oldest from the end.
-                ClassMain.ProjList.Insert(0, dialg.Projekt_Neu)
-                Do While ClassMain.ProjList.Count > 8
-                    ClassMain.ProjList.RemoveAt(ClassMain.ProjList.Count - 1)
-                Loop
-            End If
+            Using dialg As New Dialg_Neu
+                If dialg.ShowDialog = Windows.Forms.DialogResult.OK Then
+                    ' The newest project goes first, and the list keeps at most 8 entries, so a 9th
+                    ' entry drops the oldest from the end.
+                    ClassMain.ProjList.Insert(0, dialg.Projekt_Neu)
+                    Do While ClassMain.ProjList.Count > 8
+                        ClassMain.ProjList.RemoveAt(ClassMain.ProjList.Count - 1)
+                    Loop
+                    CB_Auswahl.Items.Add(dialg.Projekt_Neu.Bezeichnung)
+                    CB_Auswahl.SelectedIndex = 0
+                End If
+            End Using
         End If
     End Sub
 
@@ -51,7 +53,7 @@ Public Class Dialg_ProjAusw
         For i As Integer = 0 To ClassMain.ProjList.Count - 1
             CB_Auswahl.Items.Add(ClassMain.ProjList(i).Bezeichnung)
         Next i
-        CB_Auswahl.SelectedIndex = 0
+        If CB_Auswahl.Items.Count > 0 Then CB_Auswahl.SelectedIndex = 0
 
     End Sub
 
@@ -63,15 +65,17 @@ Public Class Dialg_ProjAusw
     End Sub
 
     Private Sub Firma_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Firma_Button.Click
-        Dim dialg As New Dialg_Firma_Edit
-        dialg.Text = String.Format("Firma für Projekt {0}", _wahlProjekt.iProps("Project"))
-        dialg.TB_Firma.Text = _wahlProjekt.iProps("Company")
-        If dialg.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' Written to the project as soon as OK is pressed here, whatever the outer dialog
-            ' returns.
-            _wahlProjekt.iProps("Company") = dialg.TB_Firma.Text
-            Firma_Button.Text = "Firma: " & _wahlProjekt.iProps("Company")
-        End If
+        If _wahlProjekt Is Nothing Then Exit Sub
+        Using dialg As New Dialg_Firma_Edit
+            dialg.Text = String.Format("Firma für Projekt {0}", _wahlProjekt.iProps("Project"))
+            dialg.TB_Firma.Text = _wahlProjekt.iProps("Company")
+            If dialg.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ' Written to the project as soon as OK is pressed here, whatever the outer dialog
+                ' returns.
+                _wahlProjekt.iProps("Company") = dialg.TB_Firma.Text
+                Firma_Button.Text = "Firma: " & _wahlProjekt.iProps("Company")
+            End If
+        End Using
     End Sub
 
 

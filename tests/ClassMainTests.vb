@@ -97,6 +97,31 @@ Public Class ClassMainTests
     End Sub
 
     <Fact>
+    Public Sub Dialg_ProjAusw_mit_leerer_Liste()
+        ' The project made on opening is selected at once.
+        ClassMain.ProjList = New List(Of Projekt)
+        Using D As New Dialg_ProjAusw, Antwort As New Dialoge(Dialoge.Neu("Getriebe", "A1", "Muster GmbH"), Sub(F) DirectCast(F, Dialg_ProjAusw).OK_Button.PerformClick())
+            Assert.Equal(DialogResult.OK, D.ShowDialog)
+            Assert.Equal(0, D.index)
+        End Using
+        ' Making it cancelled: Firma and a cancelled Neu do nothing until Neu makes one.
+        ClassMain.ProjList = New List(Of Projekt)
+        Using D As New Dialg_ProjAusw, Antwort As New Dialoge(Sub(F) F.Close(),
+                                                             Sub(F)
+                                                                 Dim A = DirectCast(F, Dialg_ProjAusw)
+                                                                 A.Firma_Button.PerformClick()
+                                                                 A.Neu_Button.PerformClick()
+                                                                 A.Neu_Button.PerformClick()
+                                                                 A.OK_Button.PerformClick()
+                                                             End Sub,
+                                                             Sub(F) F.Close(), Dialoge.Neu("Welle", "B2", ""))
+            Assert.Equal(DialogResult.OK, D.ShowDialog)
+            Assert.Equal({"Neues Projekt anlegen", "Projekt Auswahl", "Neues Projekt anlegen", "Neues Projekt anlegen"}, Antwort.Titel)
+            Assert.Equal(0, D.index)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GetProperty_sucht_in_allen_Sets()
         Dim Doc As New Inventor.PartDocument
         For Each Name In {"Title", "Company", "Project"}
