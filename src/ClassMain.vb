@@ -174,7 +174,7 @@ Public Class ClassMain
         ' Pad with Nothing up to eight entries so indices 0 to 7 below always exist. With exactly
         ' eight, count is 0 and an empty array is added.
         If ProjList.Count < 9 Then
-            Dim count = (8 - ProjList.Count)
+            Dim count = 8 - ProjList.Count
             Dim ArrProj(count - 1) As Projekt
             ProjList.AddRange(ArrProj)
         End If

@@ -1,5 +1,3 @@
-Imports System.ComponentModel.Design
-
 Public Class Dialg_ProjAusw
 
     ''' <summary>

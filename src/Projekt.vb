@@ -1,6 +1,6 @@
 Public Class Projekt
     Public iProps As New Dictionary(Of String, String)
-    Public Keys() As String = New String(2) {"Titel", "Projekt", "Firma"}
+    Public Keys() As String = {"Titel", "Projekt", "Firma"}
     Public Bezeichnung As String
     Public Sub New(ByVal Titel As String, ByVal Projekt As String, ByVal Firma As String)
         iProps.Add("Title", Titel)
